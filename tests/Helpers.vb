@@ -46,11 +46,11 @@ Module Helpers
     Return folder
   End Function
 
-  ''' <summary>Makes a PDF of blank pages with Ghostscript's pdfwrite.</summary>
+  ''' <summary>Makes a PDF of blank letter-size pages with Ghostscript's pdfwrite.</summary>
   Function MakePdf(folder As String, name As String, pages As Integer) As String
     Dim file As String = Path.Combine(folder, name)
     Dim script As String = String.Join(" ", Enumerable.Repeat("showpage", pages))
-    Process.Start("gs", "-q -sDEVICE=pdfwrite -o """ & file & """ -c """ & script & """").WaitForExit()
+    Process.Start("gs", "-q -sPAPERSIZE=letter -sDEVICE=pdfwrite -o """ & file & """ -c """ & script & """").WaitForExit()
     Return file
   End Function
 

@@ -1,0 +1,80 @@
+''' <summary>Convert (toolbar): Ghostscript through DataPass64 and the stand-ins in stubs/.</summary>
+Public Class ConvertTests
+
+  Private Shared Sub Convert(form As FormMain)
+    form.ToolStripButtonConvert.PerformClick()
+    WaitFor(Function() Not Busy(form))
+  End Sub
+
+  <Fact>
+  Public Sub EachPageBecomesAJpgAndAOnePageResultLosesItsNumber()
+    Dim source As String = NewFolder(), output As String = NewFolder()
+    Dim form As FormMain = OpenMain()
+    form.TextBoxOutputFolder.Text = output
+    form.TabControlMain.SelectedIndex = 1
+    form.TabControlMain.SelectedIndex = 0
+    Drop(form, MakePdf(source, "two.pdf", 2), MakePdf(source, "one.pdf", 1))
+    Convert(form)
+    Assert.Equal({"one.jpg", "two1.jpg", "two2.jpg"}, Directory.GetFiles(output).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+    form.Close()
+  End Sub
+
+  <Fact>
+  Public Sub TheSettingsReachTheImages()
+    Dim source As String = NewFolder(), output As String = NewFolder()
+    Dim form As FormMain = OpenMain()
+    form.TabControlMain.SelectedIndex = 1
+    form.TextBoxOutputFolder.Text = output
+    form.RadioButtonGrayscale.Checked = True
+    form.NumericUpDownJPGResolutionX.Value = 72
+    form.NumericUpDownJPGResolutionY.Value = 100
+    form.TabControlMain.SelectedIndex = 0
+    Drop(form, MakePdf(source, "page.pdf", 1))
+    Convert(form)
+    Assert.Equal({612, 1100, 1}, JpegFrame(Path.Combine(output, "page.jpg")))
+    form.TabControlMain.SelectedIndex = 1
+    form.RadioButtonHighColor.Checked = True
+    form.CheckBoxSameAsSource.Checked = True
+    form.TabControlMain.SelectedIndex = 0
+    Convert(form)
+    Assert.Equal({612, 1100, 3}, JpegFrame(Path.Combine(source, "page.jpg")))
+    form.Close()
+  End Sub
+
+  <Fact>
+  Public Sub WithoutGhostscriptInTheRegistryTheGhostscriptDialogOpens()
+    Dim source As String = NewFolder(), output As String = NewFolder()
+    Dim key As String = DataActions.__SubKeyGS
+    DataActions.__SubKeyGS = key & "\missing"
+    DataActions.__GSPath = ""
+    Try
+      Dim form As FormMain = OpenMain()
+      form.TextBoxOutputFolder.Text = output
+      form.TabControlMain.SelectedIndex = 1
+      form.TabControlMain.SelectedIndex = 0
+      Drop(form, MakePdf(source, "one.pdf", 1))
+      Dim dialog As Dictionary(Of String, Object) = Answer("OK")
+      Convert(form)
+      Assert.IsType(Of FormGhostScript)(dialog("Form"))
+      Assert.Empty(Directory.GetFiles(output))
+      form.Close()
+    Finally
+      DataActions.__SubKeyGS = key
+      DataActions.__GSPath = ""
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub AMissingPdfConvertsToNothingAndTheNextStillConverts()
+    Dim source As String = NewFolder(), output As String = NewFolder()
+    Dim form As FormMain = OpenMain()
+    form.TextBoxOutputFolder.Text = output
+    form.TabControlMain.SelectedIndex = 1
+    form.TabControlMain.SelectedIndex = 0
+    Drop(form, MakePdf(source, "gone.pdf", 1), MakePdf(source, "one.pdf", 1))
+    IO.File.Delete(Path.Combine(source, "gone.pdf"))
+    Convert(form)
+    Assert.Equal({Path.Combine(output, "one.jpg")}, Directory.GetFiles(output))
+    form.Close()
+  End Sub
+End Class
