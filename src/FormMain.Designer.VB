@@ -674,7 +674,7 @@ Partial Friend Class FormMain
         '
         'OpenFileDialogForFileList
         '
-        Me.OpenFileDialogForFileList.Filter = "PDF Files (*.PDF)|*.PDF"
+        Me.OpenFileDialogForFileList.Filter = "PDF Files (*.PDF)|*.PDF;*.pdf"
         Me.OpenFileDialogForFileList.InitialDirectory = "Environment.SpecialFolder.Desktop"
         Me.OpenFileDialogForFileList.Multiselect = True
         Me.OpenFileDialogForFileList.RestoreDirectory = True
