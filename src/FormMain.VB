@@ -461,6 +461,8 @@ Friend Class FormMain
                 WindowState = My.Settings.MainFormWindowState
             Else
                 If My.Settings.MainFormLocation.IsEmpty = False Then
+                    ' Mono centres a CenterScreen form after Load, over the restored location
+                    StartPosition = FormStartPosition.Manual
                     Location = My.Settings.MainFormLocation
                 Else
                     StartPosition = My.Settings.MainFormStartPosition
