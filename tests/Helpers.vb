@@ -113,12 +113,13 @@ Module Helpers
 
   ''' <summary>
   ''' Starts FormMain as the program does, behind the licence dialog: a fresh trial marker, the
-  ''' trial check of the start, and Try Now on the dialog; the settings start from their defaults.
+  ''' trial check of the start, and Try Now on the dialog; the settings start from their defaults
+  ''' unless kept from the last start.
   ''' </summary>
-  Function OpenMain() As FormMain
+  Function OpenMain(Optional keepSettings As Boolean = False) As FormMain
     WriteTrial(SplitKey & "rnu")
     DataActions.CheckCopy()
-    My.Settings.Reset()
+    If Not keepSettings Then My.Settings.Reset()
     Dim form As New FormMain()
     Answer("Try Now")
     form.Show()
@@ -132,6 +133,10 @@ Module Helpers
     Run(form, "ListViewMain_DragDrop", form.ListViewMain, New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     WaitFor(Function() Not Busy(form))
   End Sub
+
+  Function Names(form As FormMain) As String()
+    Return form.ListViewMain.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+  End Function
 
   Function Busy(form As FormMain) As Boolean
     Return CBool(Hide(form, "__Processing"))
