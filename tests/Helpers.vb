@@ -75,8 +75,9 @@ Module Helpers
   End Sub
 
   ''' <summary>
-  ''' Answers the next modal dialog or message box: types the file name where one is given,
-  ''' clicks the button (or closes it, given none) and returns what the dialog was (its form, and a message box's text).
+  ''' Answers the next modal dialog or message box: picks the file where one is given (or types
+  ''' the name of one to be made), clicks the button (or closes it, given none) and returns what
+  ''' the dialog was (its form, and a message box's text).
   ''' </summary>
   Function Answer(Optional button As String = Nothing, Optional fileName As String = Nothing) As Dictionary(Of String, Object)
     Dim seen As New Dictionary(Of String, Object)
@@ -91,7 +92,20 @@ Module Helpers
         Dim message As FieldInfo = dialog.GetType().GetField("msgbox_text", Hidden)
         If message IsNot Nothing Then seen("Message") = message.GetValue(dialog)
         Dim all As List(Of Control) = Controls(dialog)
-        If fileName IsNot Nothing Then all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+        Dim typed As ComboBox = all.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        If fileName IsNot Nothing AndAlso IO.File.Exists(fileName) AndAlso Not seen.ContainsKey("Folder") Then
+          ' An existing file is picked from the dialog's listing of its folder, as a user would
+          seen("Folder") = Path.GetDirectoryName(fileName)
+          typed.Text = CStr(seen("Folder"))
+          all.OfType(Of Button)().First(Function(c) c.Text.Replace("&", "") = button).PerformClick()
+          timer.Start()
+          Exit Sub
+        ElseIf fileName IsNot Nothing AndAlso IO.File.Exists(fileName) Then
+          Dim listed As ListViewItem = all.OfType(Of ListView)().Single().Items.Cast(Of ListViewItem)().FirstOrDefault(Function(i) i.Text = Path.GetFileName(fileName))
+          If listed Is Nothing Then button = "Cancel" Else listed.Selected = True
+        ElseIf fileName IsNot Nothing Then
+          typed.Text = fileName
+        End If
         If button Is Nothing Then
           dialog.Close()
         Else
