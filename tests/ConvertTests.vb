@@ -1,6 +1,15 @@
 ''' <summary>Convert (toolbar): Ghostscript through DataPass64 and the stand-ins in stubs/.</summary>
 Public Class ConvertTests
 
+  ''' <summary>The main window, with the output folder set on the Settings tab.</summary>
+  Private Shared Function OpenMainInto(output As String) As FormMain
+    Dim form As FormMain = OpenMain()
+    form.TextBoxOutputFolder.Text = output
+    form.TabControlMain.SelectedIndex = 1
+    form.TabControlMain.SelectedIndex = 0
+    Return form
+  End Function
+
   Private Shared Sub Convert(form As FormMain)
     form.ToolStripButtonConvert.PerformClick()
     WaitFor(Function() Not Busy(form))
@@ -9,10 +18,7 @@ Public Class ConvertTests
   <Fact>
   Public Sub EachPageBecomesAJpgAndAOnePageResultLosesItsNumber()
     Dim source As String = NewFolder(), output As String = NewFolder()
-    Dim form As FormMain = OpenMain()
-    form.TextBoxOutputFolder.Text = output
-    form.TabControlMain.SelectedIndex = 1
-    form.TabControlMain.SelectedIndex = 0
+    Dim form As FormMain = OpenMainInto(output)
     Drop(form, MakePdf(source, "two.pdf", 2), MakePdf(source, "one.pdf", 1))
     Convert(form)
     Assert.Equal({"one.jpg", "two1.jpg", "two2.jpg"}, Directory.GetFiles(output).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
@@ -48,10 +54,7 @@ Public Class ConvertTests
     DataActions.__SubKeyGS = key & "\missing"
     DataActions.__GSPath = ""
     Try
-      Dim form As FormMain = OpenMain()
-      form.TextBoxOutputFolder.Text = output
-      form.TabControlMain.SelectedIndex = 1
-      form.TabControlMain.SelectedIndex = 0
+      Dim form As FormMain = OpenMainInto(output)
       Drop(form, MakePdf(source, "one.pdf", 1))
       Dim dialog As Dictionary(Of String, Object) = Answer("OK")
       Convert(form)
@@ -67,10 +70,7 @@ Public Class ConvertTests
   <Fact>
   Public Sub AMissingPdfConvertsToNothingAndTheNextStillConverts()
     Dim source As String = NewFolder(), output As String = NewFolder()
-    Dim form As FormMain = OpenMain()
-    form.TextBoxOutputFolder.Text = output
-    form.TabControlMain.SelectedIndex = 1
-    form.TabControlMain.SelectedIndex = 0
+    Dim form As FormMain = OpenMainInto(output)
     Drop(form, MakePdf(source, "gone.pdf", 1), MakePdf(source, "one.pdf", 1))
     IO.File.Delete(Path.Combine(source, "gone.pdf"))
     Convert(form)
