@@ -8,7 +8,7 @@ Imports System.Reflection
 Module Helpers
   Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
 
-  Function Hide(owner As Object, name As String) As Object
+  Function FieldOf(owner As Object, name As String) As Object
     Dim t As Type = If(TypeOf owner Is Type, DirectCast(owner, Type), owner.GetType())
     Return t.GetField(name, Hidden).GetValue(If(TypeOf owner Is Type, Nothing, owner))
   End Function
@@ -20,13 +20,13 @@ Module Helpers
 
   ReadOnly Property TrialFile As String
     Get
-      Return Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\" & DataActions.__AppDataFolder & "\" & CStr(Hide(GetType(DataActions), "__SubFile"))
+      Return Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\" & DataActions.__AppDataFolder & "\" & CStr(FieldOf(GetType(DataActions), "__SubFile"))
     End Get
   End Property
 
   ReadOnly Property SplitKey As String
     Get
-      Return CStr(Hide(GetType(DataActions), "__SplitKey"))
+      Return CStr(FieldOf(GetType(DataActions), "__SplitKey"))
     End Get
   End Property
 
@@ -153,6 +153,6 @@ Module Helpers
   End Function
 
   Function Busy(form As FormMain) As Boolean
-    Return CBool(Hide(form, "__Processing"))
+    Return CBool(FieldOf(form, "__Processing"))
   End Function
 End Module

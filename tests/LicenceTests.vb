@@ -4,15 +4,12 @@ Public Class LicenceTests
   <Fact>
   Public Sub StartReadsTheTrialMarkerBeforeTheMainForm()
     Dim data As String = NewFolder()
-    Dim trial As String = data & "/" & DataActions.__AppDataFolder & "/" & CStr(Hide(GetType(DataActions), "__SubFile"))
     Dim home As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
     Environment.SetEnvironmentVariable("XDG_DATA_HOME", data)
     Dim program As Process = Nothing
     Try
       WriteTrial(SplitKey & "rnu")
-      Dim start As New ProcessStartInfo("mono", "PDFtoJPGConverter.exe") With {.UseShellExecute = False}
-      start.EnvironmentVariables("XDG_DATA_HOME") = data
-      program = Process.Start(start)
+      program = Process.Start(New ProcessStartInfo("mono", "PDFtoJPGConverter.exe") With {.UseShellExecute = False})
       WaitFor(Function() ReadTrial() <> SplitKey & "rnu")
       Assert.Equal(Now.Date, New Date(CLng(ReadTrial().Substring(SplitKey.Length))).Date)
     Finally
