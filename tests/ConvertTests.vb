@@ -10,17 +10,12 @@ Public Class ConvertTests
     Return form
   End Function
 
-  Private Shared Sub Convert(form As FormMain)
-    form.ToolStripButtonConvert.PerformClick()
-    WaitFor(Function() Not Busy(form))
-  End Sub
-
   <Fact>
   Public Sub EachPageBecomesAJpgAndAOnePageResultLosesItsNumber()
     Dim source As String = NewFolder(), output As String = NewFolder()
     Dim form As FormMain = OpenMainInto(output)
     Drop(form, MakePdf(source, "two.pdf", 2), MakePdf(source, "one.pdf", 1))
-    Convert(form)
+    ClickAndWait(form, form.ToolStripButtonConvert)
     Assert.Equal({"one.jpg", "two1.jpg", "two2.jpg"}, Directory.GetFiles(output).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
     form.Close()
   End Sub
@@ -36,13 +31,13 @@ Public Class ConvertTests
     form.NumericUpDownJPGResolutionY.Value = 100
     form.TabControlMain.SelectedIndex = 0
     Drop(form, MakePdf(source, "page.pdf", 1))
-    Convert(form)
+    ClickAndWait(form, form.ToolStripButtonConvert)
     Assert.Equal({612, 1100, 1}, JpegFrame(Path.Combine(output, "page.jpg")))
     form.TabControlMain.SelectedIndex = 1
     form.RadioButtonHighColor.Checked = True
     form.CheckBoxSameAsSource.Checked = True
     form.TabControlMain.SelectedIndex = 0
-    Convert(form)
+    ClickAndWait(form, form.ToolStripButtonConvert)
     Assert.Equal({612, 1100, 3}, JpegFrame(Path.Combine(source, "page.jpg")))
     form.Close()
   End Sub
@@ -57,7 +52,7 @@ Public Class ConvertTests
       Dim form As FormMain = OpenMainInto(output)
       Drop(form, MakePdf(source, "one.pdf", 1))
       Dim dialog As Dictionary(Of String, Object) = Answer("OK")
-      Convert(form)
+      ClickAndWait(form, form.ToolStripButtonConvert)
       Assert.IsType(Of FormGhostScript)(dialog("Form"))
       Assert.Empty(Directory.GetFiles(output))
       form.Close()
@@ -73,7 +68,7 @@ Public Class ConvertTests
     Dim form As FormMain = OpenMainInto(output)
     Drop(form, MakePdf(source, "gone.pdf", 1), MakePdf(source, "one.pdf", 1))
     IO.File.Delete(Path.Combine(source, "gone.pdf"))
-    Convert(form)
+    ClickAndWait(form, form.ToolStripButtonConvert)
     Assert.Equal({Path.Combine(output, "one.jpg")}, Directory.GetFiles(output))
     form.Close()
   End Sub

@@ -88,29 +88,25 @@ Module Helpers
         If dialog Is Nothing Then Exit Sub
         timer.Stop()
         seen("Form") = dialog
-        seen("Text") = dialog.Text
         Dim message As FieldInfo = dialog.GetType().GetField("msgbox_text", Hidden)
         If message IsNot Nothing Then seen("Message") = message.GetValue(dialog)
         Dim all As List(Of Control) = Controls(dialog)
         Dim typed As ComboBox = all.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-        If fileName IsNot Nothing AndAlso IO.File.Exists(fileName) AndAlso Not seen.ContainsKey("Folder") Then
+        Dim press As Action(Of String) = Sub(text) all.OfType(Of Button)().First(Function(c) c.Text.Replace("&", "") = text).PerformClick()
+        If fileName IsNot Nothing AndAlso Not IO.File.Exists(fileName) Then
+          typed.Text = fileName
+        ElseIf fileName IsNot Nothing AndAlso Not seen.ContainsKey("Folder") Then
           ' An existing file is picked from the dialog's listing of its folder, as a user would
           seen("Folder") = Path.GetDirectoryName(fileName)
           typed.Text = CStr(seen("Folder"))
-          all.OfType(Of Button)().First(Function(c) c.Text.Replace("&", "") = button).PerformClick()
+          press(button)
           timer.Start()
           Exit Sub
-        ElseIf fileName IsNot Nothing AndAlso IO.File.Exists(fileName) Then
+        ElseIf fileName IsNot Nothing Then
           Dim listed As ListViewItem = all.OfType(Of ListView)().Single().Items.Cast(Of ListViewItem)().FirstOrDefault(Function(i) i.Text = Path.GetFileName(fileName))
           If listed Is Nothing Then button = "Cancel" Else listed.Selected = True
-        ElseIf fileName IsNot Nothing Then
-          typed.Text = fileName
         End If
-        If button Is Nothing Then
-          dialog.Close()
-        Else
-          all.OfType(Of Button)().First(Function(c) c.Text.Replace("&", "") = button).PerformClick()
-        End If
+        If button Is Nothing Then dialog.Close() Else press(button)
       End Sub
     timer.Start()
     Return seen
@@ -145,6 +141,12 @@ Module Helpers
   Sub Drop(form As FormMain, ParamArray paths() As String)
     Dim data As New DataObject(DataFormats.FileDrop, paths)
     Run(form, "ListViewMain_DragDrop", form.ListViewMain, New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+    WaitFor(Function() Not Busy(form))
+  End Sub
+
+  ''' <summary>Clicks a toolbar button and waits while the background worker that it starts runs.</summary>
+  Sub ClickAndWait(form As FormMain, button As ToolStripItem)
+    button.PerformClick()
     WaitFor(Function() Not Busy(form))
   End Sub
 
