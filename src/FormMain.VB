@@ -14,6 +14,8 @@ Friend Class FormMain
 
     Private __Processing As Boolean = False
 
+    Private __IsRestoringFromTray As Boolean = False
+
     Private __SettingsLoaded As Boolean = False
 
     Private __ImageMagick_EXE As String
@@ -607,7 +609,9 @@ Friend Class FormMain
                 Me.Visible = False
                 NotifyIconMain.Visible = True
             Else
+                __IsRestoringFromTray = True
                 Me.Visible = True
+                __IsRestoringFromTray = False
 
                 If WindowState = FormWindowState.Minimized Then
                     WindowState = __LastWindowState
@@ -959,7 +963,7 @@ Friend Class FormMain
     Protected Overrides Sub OnResize(ByVal e As EventArgs)
         Try
             If Me.WindowState = FormWindowState.Minimized Then
-                If My.Settings.HideToTray = True Then
+                If My.Settings.HideToTray = True AndAlso __IsRestoringFromTray = False Then
                     HideToTray(True)
                     Exit Sub
                 End If

@@ -169,6 +169,9 @@ Public Class FormMainTests
     form.WindowState = FormWindowState.Minimized
     WaitFor(Function() Not form.Visible)
     Assert.True(form.NotifyIconMain.Visible)
+    form.ToolStripMenuItemShow.PerformClick()
+    WaitFor(Function() form.WindowState = FormWindowState.Normal)
+    Assert.True(form.Visible)
     form.Close()
   End Sub
 
