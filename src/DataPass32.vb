@@ -210,6 +210,8 @@ Friend Class DataPass32
       intStatus = gsapi_new_instance(lngGSInstance, lngCallerHandle)
       If intStatus < 0 Then 'can't create instance
         boolSuccess = False
+        FreeLibrary(intLoadResult) ' unload dll
+        __Fail = True
       Else
         'gsapi_init_with_args expects a character** type variable
         Dim i, intArgumentCount As Integer
@@ -245,7 +247,8 @@ Friend Class DataPass32
         End If
         FreeLibrary(intLoadResult) ' unload dll
         intLoadResult = 0
-        __Success = True
+        __Success = boolSuccess
+        __Fail = Not boolSuccess
       End If
     End If
     Return boolSuccess
@@ -273,8 +276,8 @@ Friend Class DataPass32
 #End Region
 
 #Region "DllImports"
-  Public Declare Auto Function LoadLibrary Lib "kernel32.dll" (ByRef lpFileName As String) As IntPtr
-  Public Declare Function FreeLibrary Lib "kernel32" (ByVal hLibModule As Long) As Long
+  Public Declare Auto Function LoadLibrary Lib "kernel32.dll" (ByVal lpFileName As String) As IntPtr
+  Public Declare Function FreeLibrary Lib "kernel32" (ByVal hLibModule As IntPtr) As Long
   Private Declare Sub CopyMemory Lib "kernel32" Alias "RtlMoveMemory" (ByVal dest As IntPtr, ByVal source As IntPtr, ByVal bytes As Long)
 #End Region
 

@@ -227,9 +227,10 @@ Class DataPass64
         ' A zero handle means the library could not be loaded, and only Fail is set.
         If lngDllHandle <> 0 Then
             lngRetCode = gsapi_new_instance(lngGSInstance, lngCallerHandle)
-            ' Returns False without freeing the library, and leaves both Fail and Success
-            ' unchanged.
+            ' Frees the library, sets Fail and returns False.
             If lngRetCode < 0 Then
+                FreeLibrary(lngDllHandle)
+                __Fail = True
                 Return False
             End If
             'Paramter
@@ -274,8 +275,7 @@ Class DataPass64
             gsapi_exit(lngGSInstance)
             gsapi_delete_instance(lngGSInstance)
 
-            ' The return value carries Ghostscript's result. Success below is set whenever the
-            ' library was loaded, whatever that result was.
+            ' The return value, Success and Fail carry Ghostscript's result.
             If lngRetCode >= 0 Then
                 CallGS = True
             Else
@@ -285,7 +285,8 @@ Class DataPass64
             FreeLibrary(lngDllHandle)  'free GhostScript DLL
             lngDllHandle = 0
             'Erfolg ausgeben
-            __Success = True
+            __Success = lngRetCode >= 0
+            __Fail = lngRetCode < 0
         Else
             'Error ausgeben
             __Fail = True

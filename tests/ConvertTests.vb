@@ -1,4 +1,4 @@
-''' <summary>Convert (toolbar): Ghostscript through DataPass64 and the stand-ins in stubs/.</summary>
+''' <summary>Convert (toolbar): Ghostscript through DataPass64 (DataPass32 in a 32-bit process) and the stand-ins in stubs/.</summary>
 Public Class ConvertTests
 
   ''' <summary>The main window, with the output folder set on the Settings tab.</summary>
@@ -70,6 +70,24 @@ Public Class ConvertTests
     IO.File.Delete(Path.Combine(source, "gone.pdf"))
     ClickAndWait(form, form.ToolStripButtonConvert)
     Assert.Equal({Path.Combine(output, "one.jpg")}, Directory.GetFiles(output))
+    form.Close()
+  End Sub
+
+  <Fact>
+  Public Sub GhostscriptsResultIsTheSuccessOrFailOfBothPasses()
+    Dim source As String = NewFolder(), output As String = NewFolder()
+    Dim form As FormMain = OpenMainInto(output)
+    Run(form, "IsGS")
+    Dim bad As String = Path.Combine(source, "bad.pdf")
+    File.WriteAllText(bad, "not a pdf")
+    Dim results As New List(Of Boolean)
+    For Each pdf As String In {MakePdf(source, "good.pdf", 1), bad}
+      Dim pass64 As New DataPass64(), pass32 As New DataPass32()
+      pass64.Convert(pdf)
+      pass32.Convert(pdf)
+      results.AddRange({pass64.Success, pass64.Fail, pass32.Success, pass32.Fail})
+    Next
+    Assert.Equal({True, False, True, False, False, True, False, True}, results)
     form.Close()
   End Sub
 End Class
