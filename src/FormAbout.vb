@@ -16,7 +16,7 @@ Friend Class FormAbout
         End Try
     End Sub
 
-    Private Sub LableWebsite_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelWebsite.LinkClicked
+    Private Sub LinkLabelWebsite_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelWebsite.LinkClicked
         Try
             ' Process.Start opens the URL in the default browser; errors are swallowed, so a
             ' failed click does nothing.

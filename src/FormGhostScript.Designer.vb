@@ -25,7 +25,7 @@ Partial Class FormGhostScript
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.LinkLabelContact = New System.Windows.Forms.LinkLabel()
         Me.LabelSupportMessage = New System.Windows.Forms.Label()
-        Me.LinkLabelImageMagickDownload = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabelGhostscriptDownload = New System.Windows.Forms.LinkLabel()
         Me.LabelNote = New System.Windows.Forms.Label()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
@@ -56,7 +56,7 @@ Partial Class FormGhostScript
         '
         Me.GroupBox1.Controls.Add(Me.LinkLabelContact)
         Me.GroupBox1.Controls.Add(Me.LabelSupportMessage)
-        Me.GroupBox1.Controls.Add(Me.LinkLabelImageMagickDownload)
+        Me.GroupBox1.Controls.Add(Me.LinkLabelGhostscriptDownload)
         Me.GroupBox1.Controls.Add(Me.LabelNote)
         Me.GroupBox1.Location = New System.Drawing.Point(16, 43)
         Me.GroupBox1.Margin = New System.Windows.Forms.Padding(4)
@@ -86,18 +86,18 @@ Partial Class FormGhostScript
         Me.LabelSupportMessage.TabIndex = 3
         Me.LabelSupportMessage.Text = "Please feel free to contact us, if you need any further information"
         '
-        'LinkLabelImageMagickDownload
+        'LinkLabelGhostscriptDownload
         '
-        Me.LinkLabelImageMagickDownload.AccessibleName = ""
-        Me.LinkLabelImageMagickDownload.AutoEllipsis = True
-        Me.LinkLabelImageMagickDownload.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LinkLabelImageMagickDownload.Location = New System.Drawing.Point(14, 115)
-        Me.LinkLabelImageMagickDownload.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.LinkLabelImageMagickDownload.Name = "LinkLabelImageMagickDownload"
-        Me.LinkLabelImageMagickDownload.Size = New System.Drawing.Size(360, 42)
-        Me.LinkLabelImageMagickDownload.TabIndex = 0
-        Me.LinkLabelImageMagickDownload.TabStop = True
-        Me.LinkLabelImageMagickDownload.Text = "https://vendor.example/Downloads/ImageMagick-7.0.7-2-Q16-x86-static.exe"
+        Me.LinkLabelGhostscriptDownload.AccessibleName = ""
+        Me.LinkLabelGhostscriptDownload.AutoEllipsis = True
+        Me.LinkLabelGhostscriptDownload.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkLabelGhostscriptDownload.Location = New System.Drawing.Point(14, 115)
+        Me.LinkLabelGhostscriptDownload.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.LinkLabelGhostscriptDownload.Name = "LinkLabelGhostscriptDownload"
+        Me.LinkLabelGhostscriptDownload.Size = New System.Drawing.Size(360, 42)
+        Me.LinkLabelGhostscriptDownload.TabIndex = 0
+        Me.LinkLabelGhostscriptDownload.TabStop = True
+        Me.LinkLabelGhostscriptDownload.Text = "https://vendor.example/Downloads/ImageMagick-7.0.7-2-Q16-x86-static.exe"
         '
         'LabelNote
         '
@@ -140,7 +140,7 @@ Partial Class FormGhostScript
     Friend WithEvents ButtonOK As Button
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents LabelSupportMessage As Label
-    Friend WithEvents LinkLabelImageMagickDownload As LinkLabel
+    Friend WithEvents LinkLabelGhostscriptDownload As LinkLabel
     Friend WithEvents LabelNote As Label
     Friend WithEvents LinkLabelContact As LinkLabel
 End Class

@@ -19,9 +19,9 @@ Friend Class FormGhostScript
             ' The 64-bit installer link is used only when Is_OS_64bit() returns True; otherwise
             ' the 32-bit one is shown.
             If DataActions.Is_OS_64bit() Then
-                LinkLabelImageMagickDownload.Text = _GhostscriptDownload64
+                LinkLabelGhostscriptDownload.Text = _GhostscriptDownload64
             Else
-                LinkLabelImageMagickDownload.Text = _GhostscriptDownload32
+                LinkLabelGhostscriptDownload.Text = _GhostscriptDownload32
             End If
             LinkLabelContact.Text = DataActions.__Contact
         Catch ex As Exception
@@ -29,7 +29,7 @@ Friend Class FormGhostScript
         End Try
     End Sub
 
-    Private Sub FormImageMagick_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormGhostScript_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             SetProductData()
         Catch ex As Exception
@@ -37,11 +37,11 @@ Friend Class FormGhostScript
         End Try
     End Sub
 
-    Private Sub LinkLabelImageMagickDownload_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelImageMagickDownload.LinkClicked
+    Private Sub LinkLabelGhostscriptDownload_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelGhostscriptDownload.LinkClicked
         Try
             ' Opens whichever installer address SetProductData put in the label, so the link shown
             ' and the download started always match.
-            System.Diagnostics.Process.Start(LinkLabelImageMagickDownload.Text)
+            System.Diagnostics.Process.Start(LinkLabelGhostscriptDownload.Text)
         Catch ex As Exception
 
         End Try

@@ -70,7 +70,7 @@ Partial Friend Class FormMain
         Me.StatusStripMain = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabelFileCount = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabelSpring = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.ToolStripStatusLableProcessText = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabelProcessText = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripProgressBarProcessing = New System.Windows.Forms.ToolStripProgressBar()
         Me.NotifyIconMain = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.ContextMenuStripMain = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -99,7 +99,7 @@ Partial Friend Class FormMain
         Me.ToolStripMenuItemContactUs = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripMenuItemAbout = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BackgroundWorkerImageMagick = New System.ComponentModel.BackgroundWorker()
+        Me.BackgroundWorkerForConverting = New System.ComponentModel.BackgroundWorker()
         Me.TabControlMain.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.ToolStripMain.SuspendLayout()
@@ -587,7 +587,7 @@ Partial Friend Class FormMain
         'StatusStripMain
         '
         Me.StatusStripMain.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StatusStripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabelFileCount, Me.ToolStripStatusLabelSpring, Me.ToolStripStatusLableProcessText, Me.ToolStripProgressBarProcessing})
+        Me.StatusStripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabelFileCount, Me.ToolStripStatusLabelSpring, Me.ToolStripStatusLabelProcessText, Me.ToolStripProgressBarProcessing})
         Me.StatusStripMain.Location = New System.Drawing.Point(0, 415)
         Me.StatusStripMain.Name = "StatusStripMain"
         Me.StatusStripMain.Padding = New System.Windows.Forms.Padding(1, 0, 16, 0)
@@ -612,12 +612,12 @@ Partial Friend Class FormMain
         Me.ToolStripStatusLabelSpring.Spring = True
         Me.ToolStripStatusLabelSpring.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'ToolStripStatusLableProcessText
+        'ToolStripStatusLabelProcessText
         '
-        Me.ToolStripStatusLableProcessText.BackColor = System.Drawing.Color.Transparent
-        Me.ToolStripStatusLableProcessText.Name = "ToolStripStatusLableProcessText"
-        Me.ToolStripStatusLableProcessText.Size = New System.Drawing.Size(86, 17)
-        Me.ToolStripStatusLableProcessText.Text = "Progressing..."
+        Me.ToolStripStatusLabelProcessText.BackColor = System.Drawing.Color.Transparent
+        Me.ToolStripStatusLabelProcessText.Name = "ToolStripStatusLabelProcessText"
+        Me.ToolStripStatusLabelProcessText.Size = New System.Drawing.Size(86, 17)
+        Me.ToolStripStatusLabelProcessText.Text = "Progressing..."
         '
         'ToolStripProgressBarProcessing
         '
@@ -788,10 +788,10 @@ Partial Friend Class FormMain
         Me.ToolStripMenuItemAbout.Size = New System.Drawing.Size(180, 22)
         Me.ToolStripMenuItemAbout.Text = "&About..."
         '
-        'BackgroundWorkerImageMagick
+        'BackgroundWorkerForConverting
         '
-        Me.BackgroundWorkerImageMagick.WorkerReportsProgress = True
-        Me.BackgroundWorkerImageMagick.WorkerSupportsCancellation = True
+        Me.BackgroundWorkerForConverting.WorkerReportsProgress = True
+        Me.BackgroundWorkerForConverting.WorkerSupportsCancellation = True
         '
         'FormMain
         '
@@ -834,7 +834,7 @@ Partial Friend Class FormMain
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents StatusStripMain As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabelSpring As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents ToolStripStatusLableProcessText As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabelProcessText As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripProgressBarProcessing As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents NotifyIconMain As System.Windows.Forms.NotifyIcon
     Friend WithEvents OpenFileDialogForLoadList As System.Windows.Forms.OpenFileDialog
@@ -898,7 +898,7 @@ Partial Friend Class FormMain
     Friend WithEvents ToolStripMenuItemContactUs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItemAbout As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BackgroundWorkerImageMagick As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorkerForConverting As System.ComponentModel.BackgroundWorker
     Friend WithEvents LabelDPIY As System.Windows.Forms.Label
     Friend WithEvents LabelDPIX As System.Windows.Forms.Label
     Friend WithEvents LabelJPGResolutionY As System.Windows.Forms.Label

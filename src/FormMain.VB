@@ -9,8 +9,8 @@ Friend Class FormMain
     Private __IsOptionsChanged As Boolean = False
 
     Private __LastWindowState As FormWindowState
-    Private __LastWindowsSize As Size
-    Private __LastWindowsLocation As Point
+    Private __LastWindowSize As Size
+    Private __LastWindowLocation As Point
 
     Private __Processing As Boolean = False
 
@@ -131,7 +131,7 @@ Friend Class FormMain
         End Try
     End Sub
 
-    Private Sub ToolStripMenuItemBuyNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemBuyLicense.Click
+    Private Sub ToolStripMenuItemBuyLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemBuyLicense.Click
         Try
             Process.Start(DataActions.__Purchase)
         Catch ex As Exception
@@ -490,7 +490,7 @@ Friend Class FormMain
             ListViewMain.Columns(0).Width = My.Settings.ListviewCol1
             ListViewMain.Columns(1).Width = My.Settings.ListviewCol2
 
-            ToolStripStatusLableProcessText.Text = String.Empty
+            ToolStripStatusLabelProcessText.Text = String.Empty
             ToolStripProgressBarProcessing.Visible = False
             ToolStripStatusLabelFileCount.Text = "Drop files or folders in the list"
 
@@ -585,8 +585,8 @@ Friend Class FormMain
                 With My.Settings
                     .MainFormStartPosition = StartPosition
                     .MainFormWindowState = WindowState
-                    .MainFormSize = __LastWindowsSize
-                    .MainFormLocation = __LastWindowsLocation
+                    .MainFormSize = __LastWindowSize
+                    .MainFormLocation = __LastWindowLocation
                     .ListviewCol1 = ListViewMain.Columns(0).Width
                     .ListviewCol2 = ListViewMain.Columns(1).Width
                     .MainFormTabNo = TabControlMain.SelectedIndex
@@ -864,7 +864,7 @@ Friend Class FormMain
     Private Sub LockScreen(ByVal pIsLock As Boolean, ByVal pProcessingMessage As String)
         Try
 
-            ToolStripStatusLableProcessText.Text = pProcessingMessage
+            ToolStripStatusLabelProcessText.Text = pProcessingMessage
 
             If pIsLock = True Then
                 __Processing = True
@@ -916,7 +916,7 @@ Friend Class FormMain
                 _pPath(_NewCounter) = ListViewMain.Items.Item(_NewCounter).Tag
             Next
 
-            BackgroundWorkerImageMagick.RunWorkerAsync(_pPath)
+            BackgroundWorkerForConverting.RunWorkerAsync(_pPath)
         Catch ex As Exception
             LockScreen(False, String.Empty)
         End Try
@@ -951,7 +951,7 @@ Friend Class FormMain
     Protected Overrides Sub OnLocationChanged(ByVal e As System.EventArgs)
         Try
             If Me.WindowState <> FormWindowState.Minimized Then
-                __LastWindowsLocation = Me.Location
+                __LastWindowLocation = Me.Location
             End If
 
             MyBase.OnLocationChanged(e)
@@ -969,7 +969,7 @@ Friend Class FormMain
                 End If
             Else
                 __LastWindowState = Me.WindowState
-                __LastWindowsSize = Me.Size
+                __LastWindowSize = Me.Size
             End If
 
             MyBase.OnResize(e)
@@ -986,7 +986,7 @@ Friend Class FormMain
         RestoreDefaults()
     End Sub
 
-    Private Sub TextBoxOutputDirectory_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxOutputFolder.TextChanged
+    Private Sub TextBoxOutputFolder_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxOutputFolder.TextChanged
         Try
             __IsOptionsChanged = True
         Catch ex As Exception
@@ -1190,9 +1190,9 @@ Friend Class FormMain
 
 #End Region
 
-#Region " BackgroundWorkerImageMagick "
+#Region " BackgroundWorkerForConverting "
 
-    Private Sub BackgroundWorkerImageMagick_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerImageMagick.DoWork
+    Private Sub BackgroundWorkerForConverting_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerForConverting.DoWork
         Try
 
             Dim _pFiles() As String = e.Argument
@@ -1202,7 +1202,7 @@ Friend Class FormMain
 
             For Each Element As String In _pFiles
 
-                With BackgroundWorkerImageMagick
+                With BackgroundWorkerForConverting
                     .ReportProgress(0, _pCounter)
                 End With
 
@@ -1226,15 +1226,15 @@ Friend Class FormMain
         End Try
     End Sub
 
-    Private Sub BackgroundWorkerImageMagick_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorkerImageMagick.ProgressChanged
+    Private Sub BackgroundWorkerForConverting_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorkerForConverting.ProgressChanged
         Try
-            ToolStripStatusLableProcessText.Text = "Coverting " & e.UserState.ToString & "/" & ListViewMain.Items.Count & " ..."
+            ToolStripStatusLabelProcessText.Text = "Coverting " & e.UserState.ToString & "/" & ListViewMain.Items.Count & " ..."
         Catch ex As Exception
 
         End Try
     End Sub
 
-    Private Sub BackgroundWorkerImageMagick_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerImageMagick.RunWorkerCompleted
+    Private Sub BackgroundWorkerForConverting_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerForConverting.RunWorkerCompleted
         Try
             LockScreen(False, String.Empty)
 
