@@ -267,7 +267,7 @@ Class DataActions
 
 #Region "64Bit or 32bit"
   '------------------------------------------------------------
-  Public Shared Function Is_OS_64bit() As Boolean
+  Public Shared Function Is64BitProcess() As Boolean
     Try
       If IntPtr.Size = 8 Then
         Return True

@@ -16,9 +16,9 @@ Friend Class FormGhostScript
     Private Sub SetProductData()
         Try
             LabelNote.Text = "Please note, " & DataActions.__ProductName & " v" & DataActions.__Version & " requires free and open-source GPL Ghostscript " & DataActions.__GhostscriptVersion & " library to be installed on your computer to process files. Refer to the link below to download and install it on your computer."
-            ' The 64-bit installer link is used only when Is_OS_64bit() returns True; otherwise
+            ' The 64-bit installer link is used only when Is64BitProcess() returns True; otherwise
             ' the 32-bit one is shown.
-            If DataActions.Is_OS_64bit() Then
+            If DataActions.Is64BitProcess() Then
                 LinkLabelGhostscriptDownload.Text = _GhostscriptDownload64
             Else
                 LinkLabelGhostscriptDownload.Text = _GhostscriptDownload32

@@ -1198,7 +1198,7 @@ Friend Class FormMain
             Dim _pFiles() As String = e.Argument
             Dim _pCounter As Integer = 1
 
-            Dim Is64 As Boolean = DataActions.Is_OS_64bit
+            Dim Is64 As Boolean = DataActions.Is64BitProcess
 
             For Each Element As String In _pFiles
 
