@@ -63,11 +63,11 @@ Friend Class DataPass32
   Public Sub Convert(ByVal pPDFFilePath As String)
     Try
       Dim args(0) As String
-      Dim intOutputFolder As String
+      Dim OutputDirectory As String
       If My.Settings.S_SaveAsSource Then
-        intOutputFolder = IO.Path.GetDirectoryName(pPDFFilePath)
+        OutputDirectory = IO.Path.GetDirectoryName(pPDFFilePath)
       Else
-        intOutputFolder = My.Settings.S_OutputFolder
+        OutputDirectory = My.Settings.S_OutputFolder
       End If
       ReDim args(8)
       args(0) = "PDFtoImage"
@@ -77,13 +77,13 @@ Friend Class DataPass32
       args(4) = "-r" & My.Settings.S_JPGResolutionX & "x" & My.Settings.S_JPGResolutionY
       args(5) = "-dJPEGQ=" & My.Settings.S_Quality
       Select Case My.Settings.S_JPGColor
-        Case 0 '0=colour
+        Case ColorDepth.Color
           args(6) = "-sDEVICE=jpeg"
-        Case 1 '1=black and white
+        Case ColorDepth.Gray
           args(6) = "-sDEVICE=jpeggray"
       End Select
       'When working with multiple pages use %d. The %d represents the page number.
-      args(7) = "-sOutputFile=" & intOutputFolder & "\" & IO.Path.GetFileNameWithoutExtension(pPDFFilePath) & "%d.jpg"
+      args(7) = "-sOutputFile=" & OutputDirectory & "\" & IO.Path.GetFileNameWithoutExtension(pPDFFilePath) & "%d.jpg"
       args(8) = pPDFFilePath
       CallGS(args)
     Catch ex As Exception
@@ -199,18 +199,18 @@ Friend Class DataPass32
 
   Private Function CallGS(ByVal astrGSArgs() As String) As Boolean
     Dim boolSuccess As Boolean
-    Dim intLoadResult As Long
+    Dim lngDllHandle As Long
     Dim intStatus As Integer
     Dim lngGSInstance As IntPtr
     Dim lngCallerHandle As IntPtr 'used by callbacks if you need it
-    intLoadResult = LoadLibrary(DataActions.__GSPath)
-    If intLoadResult = 0 Then 'can't find the dll
+    lngDllHandle = LoadLibrary(DataActions.__GSPath)
+    If lngDllHandle = 0 Then 'can't find the dll
       __Fail = True
     Else
       intStatus = gsapi_new_instance(lngGSInstance, lngCallerHandle)
       If intStatus < 0 Then 'can't create instance
         boolSuccess = False
-        FreeLibrary(intLoadResult) ' unload dll
+        FreeLibrary(lngDllHandle) ' unload dll
         __Fail = True
       Else
         'gsapi_init_with_args expects a character** type variable
@@ -245,8 +245,8 @@ Friend Class DataPass32
         Else
           boolSuccess = False
         End If
-        FreeLibrary(intLoadResult) ' unload dll
-        intLoadResult = 0
+        FreeLibrary(lngDllHandle) ' unload dll
+        lngDllHandle = 0
         __Success = boolSuccess
         __Fail = Not boolSuccess
       End If

@@ -243,7 +243,7 @@ Class DataPass64
             'Paramter einlesen
             For i = 0 To intArgCount
 
-                lngArgs(i) = StringToAnsiZ(CStr(astrGSArgs(i)))
+                lngArgs(i) = StringToAnsiZ(astrGSArgs(i))
                 ' Each byte array is pinned so the garbage collector cannot move it while
                 ' Ghostscript holds its address. The handles are freed only after
                 ' gsapi_init_with_args has returned.
