@@ -357,9 +357,7 @@ Friend Class FormMain
                         Dim info As New FileInfo(str)
 
                         If info Is Nothing = False Then
-                            Dim p As String = LCase(info.Extension)
-
-                            If p = ".pdf" Then
+                            If LCase(info.Extension) = ".pdf" Then
                                 .ReportProgress(0, str)
                             End If
                         End If
@@ -379,9 +377,7 @@ Friend Class FormMain
             With fileInfo
 
                 If Me.ImageListForFileList.Images.ContainsKey(fileInfo.Extension) = False Then
-                    Dim objIcon As Icon = SystemIcons.WinLogo
-                    objIcon = Icon.ExtractAssociatedIcon(fileInfo.FullName)
-                    Me.ImageListForFileList.Images.Add(fileInfo.Extension, objIcon)
+                    Me.ImageListForFileList.Images.Add(fileInfo.Extension, Icon.ExtractAssociatedIcon(fileInfo.FullName))
                 End If
 
                 Dim lvi As New ListViewItem(fileInfo.Name)
@@ -515,9 +511,9 @@ Friend Class FormMain
                 .S_ViewAfterConversion = CheckBoxViewAfterConversion.Checked
 
                 If RadioButtonHighColor.Checked = True Then
-                    .S_JPGColor = 0
+                    .S_JPGColor = ColorDepth.Color
                 ElseIf RadioButtonGrayscale.Checked = True Then
-                    .S_JPGColor = 1
+                    .S_JPGColor = ColorDepth.Gray
                 End If
 
                 .S_JPGResolutionX = Convert.ToInt32(NumericUpDownJPGResolutionX.Value)
@@ -552,9 +548,9 @@ Friend Class FormMain
                 CheckBoxViewAfterConversion.Checked = .S_ViewAfterConversion
 
                 Select Case .S_JPGColor
-                    Case 0
+                    Case ColorDepth.Color
                         RadioButtonHighColor.Checked = True
-                    Case 1
+                    Case ColorDepth.Gray
                         RadioButtonGrayscale.Checked = True
                 End Select
 
@@ -790,8 +786,7 @@ Friend Class FormMain
         Try
             Process.Start("explorer.exe", pFolderPath)
         Catch ex As Exception
-            Dim p As String = ex.Message
-            MsgBox(p)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -799,8 +794,7 @@ Friend Class FormMain
         Try
             Process.Start(pFileName)
         Catch ex As Exception
-            Dim p As String = ex.Message
-            MsgBox(p)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -1087,19 +1081,19 @@ Friend Class FormMain
     Private Sub RemoveONEFromFileName(ByVal pFileName As String)
         Try
 
-            Dim p As String
+            Dim _pOutputFolder As String
 
             If My.Settings.S_SaveAsSource = True Then
-                p = System.IO.Path.GetDirectoryName(pFileName)
+                _pOutputFolder = System.IO.Path.GetDirectoryName(pFileName)
             Else
-                p = My.Settings.S_OutputFolder
+                _pOutputFolder = My.Settings.S_OutputFolder
             End If
 
-            If File.Exists(p & "\" & Path.GetFileNameWithoutExtension(pFileName) & "2.jpg") = False Then
-                Dim pNewFileName As String = p & "\" & Path.GetFileNameWithoutExtension(pFileName) & "1.jpg"
+            If File.Exists(_pOutputFolder & "\" & Path.GetFileNameWithoutExtension(pFileName) & "2.jpg") = False Then
+                Dim pFirstPageFileName As String = _pOutputFolder & "\" & Path.GetFileNameWithoutExtension(pFileName) & "1.jpg"
 
-                If File.Exists(pNewFileName) Then
-                    My.Computer.FileSystem.RenameFile(pNewFileName, Path.GetFileNameWithoutExtension(pFileName) & ".jpg")
+                If File.Exists(pFirstPageFileName) Then
+                    My.Computer.FileSystem.RenameFile(pFirstPageFileName, Path.GetFileNameWithoutExtension(pFileName) & ".jpg")
                 End If
             End If
 
