@@ -257,7 +257,7 @@ Friend Class DataPass32
 #End Region
 
 
-#Region "Copy GS Data"
+#Region "Properties"
   Public ReadOnly Property Fail As Boolean
     Get
       Return __Fail
@@ -270,7 +270,7 @@ Friend Class DataPass32
   End Property
 #End Region
 
-#Region "Compares"
+#Region "Variables"
   Private __Fail As Boolean = False
   Private __Success As Boolean = False
 #End Region
